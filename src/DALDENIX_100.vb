@@ -362,8 +362,8 @@ Public Class DALDENIX_100
 
 
     ''' <summary>
-    ''' Sorts by the number after the first three characters, so COM10 follows COM9 rather than
-    ''' COM1. Every name must be three characters followed by digits, or Integer.Parse throws.
+    ''' Sorts by the number at the end of each name, so COM10 follows COM9 rather than COM1, and
+    ''' /dev/ttyACM10 follows /dev/ttyACM9. Every name must end in digits, or Integer.Parse throws.
     ''' </summary>
     Private Function GetSerialPortNames() As String()
         Dim Str() As String = IO.Ports.SerialPort.GetPortNames()
@@ -374,7 +374,7 @@ Public Class DALDENIX_100
         Dim i As Integer
         Dim FlgSort As Boolean
         For i = 0 To UBound(Str)
-            Ports(i) = Integer.Parse(Str(i).Substring(3))
+            Ports(i) = Integer.Parse(System.Text.RegularExpressions.Regex.Match(Str(i), "\d+$").Value)
         Next
 
         Do
