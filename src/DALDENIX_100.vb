@@ -519,18 +519,17 @@ Public Class DALDENIX_100
         Port.PortName = PortName
         Port.BaudRate = BaudRate
         Port.DataBits = 8
-        Port.DiscardNull = False
         Port.DtrEnable = False
         Port.Handshake = System.IO.Ports.Handshake.None
-        ' Framing must match the device: 8 data bits, odd parity, one stop bit, no handshake. A
-        ' byte with a parity error is replaced by 63, the ASCII code of ?.
+        ' Framing must match the device: 8 data bits, odd parity, one stop bit, no handshake.
+        ' DiscardNull, ParityReplace and ReceivedBytesThreshold are not set: Mono's SerialPort
+        ' throws NotImplementedException from their setters, and their defaults (False, 63, the
+        ' ASCII code of ?, and 1) are the values wanted.
         Port.Parity = System.IO.Ports.Parity.Odd
-        Port.ParityReplace = CType(63S, Byte)
         Port.ReadBufferSize = 4096
         ' ReadByte is called only when BytesToRead is above zero, so the infinite timeout does not
         ' block the loop.
         Port.ReadTimeout = System.IO.Ports.SerialPort.InfiniteTimeout
-        Port.ReceivedBytesThreshold = 1
         Port.RtsEnable = False
         Port.StopBits = System.IO.Ports.StopBits.One
         Port.WriteBufferSize = 2048

@@ -1,0 +1,88 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The board stand-in, started as its README command does, with its standard input kept for
+''' giving it distances.
+''' </summary>
+Public Class Board
+    Implements IDisposable
+
+    Public ReadOnly Path As String
+    Private ReadOnly Process As Process
+
+    Public Sub New(Path As String)
+        Me.Path = Path
+        Dim Exe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Device.exe")
+        Process = Process.Start(New ProcessStartInfo("mono", """" + Exe + """ " + Path) With {
+            .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+        Process.StandardOutput.ReadLine()
+    End Sub
+
+    Public Sub Distance(Cm As Integer)
+        Process.StandardInput.WriteLine(Cm)
+        Process.StandardInput.Flush()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Process.StandardInput.Close()
+        Process.WaitForExit()
+    End Sub
+End Class
+
+Public Module Session
+
+    ''' <summary>
+    ''' Shows a new window and chooses Path in its port list.
+    ''' </summary>
+    Public Function Open(Path As String) As DALDENIX_100
+        Dim Form As New DALDENIX_100
+        Form.Show()
+        CType(Find(Form, "cmbSerialPort"), ComboBox).SelectedItem = Path
+        Return Form
+    End Function
+
+    Public Function Find(Form As Form, Name As String) As Control
+        Return Form.Controls.Find(Name, True)(0)
+    End Function
+
+    Public Sub Click(Form As Form, Name As String)
+        CType(Find(Form, Name), Button).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Clicks Connect and, while Connect loops, runs Script from a timer tick as a user acts: each
+    ''' condition that it yields is waited for before it goes on. When it ends, Disconnect is
+    ''' clicked. Returns whether the script ran to its end before the session ended; an exception
+    ''' in the script, or 20 seconds without an end, ends the session and is thrown here.
+    ''' </summary>
+    Public Function Run(Form As DALDENIX_100, Script As Func(Of IEnumerable(Of Func(Of Boolean)))) As Boolean
+        Dim Steps As IEnumerator(Of Func(Of Boolean)) = Script().GetEnumerator
+        Dim Ready As Func(Of Boolean) = Function() True
+        Dim Finished As Boolean = False
+        Dim Failure As Exception = Nothing
+        Dim Deadline As Date = Date.Now.AddSeconds(20)
+        Dim Ticker As New Timer With {.Interval = 20}
+        AddHandler Ticker.Tick,
+            Sub()
+                Try
+                    If Date.Now > Deadline Then Throw New TimeoutException("The script did not end.")
+                    If Not Ready() Then Exit Sub
+                    If Steps.MoveNext Then
+                        Ready = Steps.Current
+                        Exit Sub
+                    End If
+                    Finished = True
+                Catch ex As Exception
+                    Failure = ex
+                End Try
+                Ticker.Stop()
+                Click(Form, "cmdConnect")
+            End Sub
+        Ticker.Start()
+        Click(Form, "cmdConnect")
+        Ticker.Stop()
+        If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
+        Return Finished
+    End Function
+
+End Module
