@@ -110,6 +110,8 @@ Public Class ConnectTests
                 Assert.Equal("Sleep mode", Label.Text)
                 ' Asleep, the board does not detect.
                 Board.Distance(50)
+                Dim Seen As Date = Date.Now.AddMilliseconds(300)
+                Yield Function() Date.Now > Seen
                 Click(Form, "cmdDetectMode")
                 Click(Form, "cmdThreshCommand")
                 Click(Form, "cmdQueryMode")
@@ -134,6 +136,8 @@ Public Class ConnectTests
                 Assert.Equal("@SM300", Lines(Form, "lblCmdSend").Last)
                 ' 80 cm is beyond the new approach threshold.
                 Board.Distance(80)
+                Dim Seen As Date = Date.Now.AddMilliseconds(300)
+                Yield Function() Date.Now > Seen
                 Label.Text = ""
                 Click(Form, "cmdQueryDetect")
                 Yield Function() Label.Text <> ""
