@@ -2,38 +2,13 @@ Public Class ConnectTests
 
     Private Const Port As String = "/dev/ttyACM91"
 
-    ''' <summary>
-    ''' Holds once the answer to the last of Connect's seven queries has been shown.
-    ''' </summary>
-    Private Shared Function Connected(Form As Form) As Func(Of Boolean)
-        Return Function() Find(Form, "txtQueryThreshAD").Text = "512"
-    End Function
-
-    ''' <summary>
-    ''' Starts the board stand-in, shows a window on its port and connects; once Connect's queries
-    ''' are answered, runs Script as Session.Run does, then disconnects.
-    ''' </summary>
-    Private Shared Sub WhileConnected(Script As Func(Of Board, DALDENIX_100, IEnumerable(Of Func(Of Boolean))))
-        Using Board As New Board(Port)
-            Dim Form = Session.Open(Port)
-            Assert.True(Run(Form,
-                Iterator Function() As IEnumerable(Of Func(Of Boolean))
-                    Yield Connected(Form)
-                    For Each Condition In Script(Board, Form)
-                        Yield Condition
-                    Next
-                End Function))
-            Form.Hide()
-        End Using
-    End Sub
-
     Private Shared Function Lines(Form As Form, Name As String) As String()
         Return Find(Form, Name).Text.Split({vbCrLf}, StringSplitOptions.None).Reverse.Skip(1).Reverse.ToArray
     End Function
 
     <Fact>
     Public Sub ConnectShowsTheBoardsState()
-        WhileConnected(
+        WhileConnected(Port,
             Iterator Function(Board As Board, Form As DALDENIX_100) As IEnumerable(Of Func(Of Boolean))
                 Dim Count As Integer
                 Assert.Equal("1.00", Find(Form, "txtVer").Text)
@@ -48,7 +23,7 @@ Public Class ConnectTests
 
     <Fact>
     Public Sub DistancesTurnTheLabelAndChartTheSteps()
-        WhileConnected(
+        WhileConnected(Port,
             Iterator Function(Board As Board, Form As DALDENIX_100) As IEnumerable(Of Func(Of Boolean))
                 Dim Label = Find(Form, "lblDetect")
                 Dim Chart As Chart = Find(Form, "chartDetect")
@@ -80,7 +55,7 @@ Public Class ConnectTests
 
     <Fact>
     Public Sub QueryButtonsShowWhatTheBoardHoldsNow()
-        WhileConnected(
+        WhileConnected(Port,
             Iterator Function(Board As Board, Form As DALDENIX_100) As IEnumerable(Of Func(Of Boolean))
                 Dim Boxes = {"lblDetect", "txtQueryMode", "txtQueryThreshMode", "txtThreshP", "txtThreshM", "txtQueryThreshAD"}
                 Board.Distance(50)
@@ -98,7 +73,7 @@ Public Class ConnectTests
 
     <Fact>
     Public Sub ModeButtonsChangeTheBoard()
-        WhileConnected(
+        WhileConnected(Port,
             Iterator Function(Board As Board, Form As DALDENIX_100) As IEnumerable(Of Func(Of Boolean))
                 Dim Label = Find(Form, "lblDetect")
                 Click(Form, "cmdSleepMode")
@@ -127,7 +102,7 @@ Public Class ConnectTests
 
     <Fact>
     Public Sub TypedThresholdsReachTheBoard()
-        WhileConnected(
+        WhileConnected(Port,
             Iterator Function(Board As Board, Form As DALDENIX_100) As IEnumerable(Of Func(Of Boolean))
                 Dim Label = Find(Form, "lblDetect")
                 Find(Form, "txtThreshP").Text = "60"
@@ -154,7 +129,7 @@ Public Class ConnectTests
 
     <Fact>
     Public Sub SentCommandAndAnswerShowInTheListThatKeepsTheLinesThatFit()
-        WhileConnected(
+        WhileConnected(Port,
             Iterator Function(Board As Board, Form As DALDENIX_100) As IEnumerable(Of Func(Of Boolean))
                 Find(Form, "txtSendCmd").Text = "@V?"
                 Click(Form, "cmdSendCmd")

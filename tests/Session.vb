@@ -64,18 +64,21 @@ Public Module Session
         Dim Ticker As New Timer With {.Interval = 20}
         AddHandler Ticker.Tick,
             Sub()
+                ' Stopped while a step runs, so that a modal dialog the step opens does not re-enter.
+                Ticker.Stop()
                 Try
                     If Date.Now > Deadline Then Throw New TimeoutException("The script did not end.")
-                    If Not Ready() Then Exit Sub
-                    If Steps.MoveNext Then
-                        Ready = Steps.Current
+                    If Ready() Then
+                        Finished = Not Steps.MoveNext
+                        If Not Finished Then Ready = Steps.Current
+                    End If
+                    If Not Finished Then
+                        Ticker.Start()
                         Exit Sub
                     End If
-                    Finished = True
                 Catch ex As Exception
                     Failure = ex
                 End Try
-                Ticker.Stop()
                 Click(Form, "cmdConnect")
             End Sub
         Ticker.Start()
@@ -84,5 +87,49 @@ Public Module Session
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
         Return Finished
     End Function
+
+    ''' <summary>
+    ''' Holds once the answer to the last of Connect's seven queries has been shown.
+    ''' </summary>
+    Public Function Connected(Form As Form) As Func(Of Boolean)
+        Return Function() Find(Form, "txtQueryThreshAD").Text = "512"
+    End Function
+
+    ''' <summary>
+    ''' Starts the board stand-in, shows a window on its port and connects; once Connect's queries
+    ''' are answered, runs Script as Session.Run does, then disconnects.
+    ''' </summary>
+    Public Sub WhileConnected(Port As String, Script As Func(Of Board, DALDENIX_100, IEnumerable(Of Func(Of Boolean))))
+        Using Board As New Board(Port)
+            Dim Form = Session.Open(Port)
+            Assert.True(Run(Form,
+                Iterator Function() As IEnumerable(Of Func(Of Boolean))
+                    Yield Connected(Form)
+                    For Each Condition In Script(Board, Form)
+                        Yield Condition
+                    Next
+                End Function))
+            Form.Hide()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Answers the save dialog that the next click opens, as a user does: types FileName and clicks
+    ''' Save, or clicks Cancel when FileName is Nothing.
+    ''' </summary>
+    Public Sub AnswerSaveDialog(FileName As String)
+        Dim Ticker As New Timer With {.Interval = 50}
+        AddHandler Ticker.Tick,
+            Sub()
+                Dim Dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.Text = "Save As")
+                If Dialog Is Nothing Then Exit Sub
+                Ticker.Stop()
+                If FileName IsNot Nothing Then
+                    Dialog.Controls.OfType(Of ComboBox).First(Function(Box) Box.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+                End If
+                Dialog.Controls.OfType(Of Button).First(Function(B) B.Text = If(FileName Is Nothing, "Cancel", "Save")).PerformClick()
+            End Sub
+        Ticker.Start()
+    End Sub
 
 End Module
