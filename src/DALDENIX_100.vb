@@ -600,8 +600,9 @@ Public Class DALDENIX_100
             ' Writes the old and new values with the same time, giving the same step shape as the
             ' chart.
             If FlgLog = 1 Then
-                Logs.WriteLine("{0},{1}", (System.DateTime.Now - T0Log).TotalSeconds.ToString("####0.00"), StatDetect)
-                Logs.WriteLine("{0},{1}", (System.DateTime.Now - T0Log).TotalSeconds.ToString("####0.00"), value)
+                Dim ActimeLog As String = (System.DateTime.Now - T0Log).TotalSeconds.ToString("####0.00")
+                Logs.WriteLine("{0},{1}", ActimeLog, StatDetect)
+                Logs.WriteLine("{0},{1}", ActimeLog, value)
             End If
 
             DataPrev(0) = (System.DateTime.Now - T0).TotalSeconds
