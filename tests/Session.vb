@@ -7,11 +7,9 @@
 Public Class Board
     Implements IDisposable
 
-    Public ReadOnly Path As String
     Private ReadOnly Process As Process
 
     Public Sub New(Path As String)
-        Me.Path = Path
         Dim Exe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Device.exe")
         Process = Process.Start(New ProcessStartInfo("mono", """" + Exe + """ " + Path) With {
             .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
