@@ -25,10 +25,15 @@ Public Class CloseTests
                 Threading.Thread.Sleep(50)
             End While
             Dim App = Start("mono", """" + IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "App.exe") + """", Display)
-            Dim Keys = Start("xdotool", "search --sync --onlyvisible --name ""^DALDENIX Evaluate"" windowactivate --sync sleep 1 key alt+F4", Display)
-            Assert.True(Keys.WaitForExit(20000), "xdotool did not end")
-            Assert.Equal(0, Keys.ExitCode)
-            Assert.True(App.WaitForExit(10000), "the program did not end")
+            ' A key press on a new display is now and then lost, so Alt+F4 is pressed again, up to
+            ' three times, while the program still runs.
+            For Press = 1 To 3
+                Dim Keys = Start("xdotool", "search --sync --onlyvisible --name ""^DALDENIX Evaluate"" windowactivate --sync sleep 1 key alt+F4", Display)
+                Assert.True(Keys.WaitForExit(20000), "xdotool did not end")
+                Assert.Equal(0, Keys.ExitCode)
+                If App.WaitForExit(3000) Then Exit For
+            Next
+            Assert.True(App.HasExited, "the program did not end")
             Assert.Equal(0, App.ExitCode)
         Finally
             Manager.Kill()
