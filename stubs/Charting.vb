@@ -68,7 +68,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
             Dim Area As ChartArea = ChartAreas(0)
             Dim X As Axis = Area.AxisX, Y As Axis = Area.AxisY
-            Dim Bottom As Single = Height - 4 - G.MeasureString("0", Font).Height - G.MeasureString(X.Title, X.TitleFont).Height
+            Dim TitleSize As SizeF = G.MeasureString(X.Title, X.TitleFont)
+            Dim Bottom As Single = Height - 4 - G.MeasureString("0", Font).Height - TitleSize.Height
             Dim Left As Single = 8
             For Each L As CustomLabel In Y.CustomLabels
                 Left = Math.Max(Left, G.MeasureString(L.Text, Font).Width + 8)
@@ -77,7 +78,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             If Plot.Width <= 0 OrElse Plot.Height <= 0 Then Exit Sub
             G.DrawRectangle(Pens.Black, Plot.X, Plot.Y, Plot.Width, Plot.Height)
 
-            Dim TitleSize As SizeF = G.MeasureString(X.Title, X.TitleFont)
             G.DrawString(X.Title, X.TitleFont, Brushes.Black, Plot.X + (Plot.Width - TitleSize.Width) / 2, Height - 4 - TitleSize.Height)
             If Not (X.Maximum > X.Minimum AndAlso Y.Maximum > Y.Minimum) Then Exit Sub
             G.DrawString(X.Minimum.ToString, Font, Brushes.Black, Plot.Left, Plot.Bottom + 2)
