@@ -638,9 +638,11 @@ Public Class DALDENIX_100
     End Sub
     ''' <summary>
     ''' End stops the process outright, so a Connect loop still running under DoEvents does not
-    ''' resume after the form is gone.
+    ''' resume after the form is gone. A log being recorded is closed first, so that its buffered
+    ''' lines reach the file.
     ''' </summary>
     Private Sub DALDENIX_001_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Call WriteLogEnd()
         End
 
 
@@ -764,15 +766,22 @@ Public Class DALDENIX_100
         Dim SFD As New SaveFileDialog
         SFD.Filter = "CSV file(*.csv)|*.csv|All file(*.*)|*.*"
         Dim ret = SFD.ShowDialog()
-        ' Any result other than Cancel starts logging. The file is overwritten and written in
-        ' Shift-JIS. The other save button is disabled so only one log mode runs at a time.
+        ' Any result other than Cancel starts logging, once the file is open: one that cannot be
+        ' opened, for example because another program holds it, is reported and starts no log. The
+        ' file is overwritten and written in Shift-JIS. The other save button is disabled so only
+        ' one log mode runs at a time.
         If ret <> Windows.Forms.DialogResult.Cancel Then
+            Try
+                Logs = New System.IO.StreamWriter(SFD.FileName, False, System.Text.Encoding.GetEncoding("shift-jis"))
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+                Exit Sub
+            End Try
             FlgLog = FlgLogNum
             cmdNonSelect.Enabled = False
             cmdSelect.Text = "Save complete"
             FnLog = SFD.FileName
             lblFnLog.Text = FnLog
-            Logs = New System.IO.StreamWriter(FnLog, False, System.Text.Encoding.GetEncoding("shift-jis"))
             Call WriteLogHeader()
             lblOnLogSave.Visible = True
 

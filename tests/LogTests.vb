@@ -56,6 +56,27 @@ Public Class LogTests
     End Sub
 
     <Fact>
+    Public Sub LogFileThatAnotherHolderLocksIsReportedAndStartsNoLog()
+        Dim FileName As String = IO.Path.GetTempPath + "held.csv"
+        Dim Reported As Boolean = False
+        Using New IO.FileStream(FileName, IO.FileMode.Create, IO.FileAccess.ReadWrite, IO.FileShare.None)
+            WhileConnected(Port,
+                Iterator Function(Board As Board, Form As DALDENIX_100) As IEnumerable(Of Func(Of Boolean))
+                    AnswerSaveDialog(FileName)
+                    AnswerMessageBox("Save", Sub() Return)
+                    AnswerMessageBox("", Sub() Reported = True)
+                    Click(Form, "cmdSaveDetect")
+                    Assert.Equal("Save log" + vbCrLf + "(Detect result only)", Find(Form, "cmdSaveDetect").Text)
+                    Assert.True(Find(Form, "cmdSaveAll").Enabled)
+                    ' With no log started, a detection writes nothing.
+                    Board.Distance(50)
+                    Yield Function() Find(Form, "lblDetect").Text = "Approaching"
+                End Function)
+        End Using
+        Assert.True(Reported)
+    End Sub
+
+    <Fact>
     Public Sub CancelInTheSaveDialogStartsNoLog()
         WhileConnected(Port,
             Iterator Function(Board As Board, Form As DALDENIX_100) As IEnumerable(Of Func(Of Boolean))

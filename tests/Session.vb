@@ -130,4 +130,21 @@ Public Module Session
         Ticker.Start()
     End Sub
 
+    ''' <summary>
+    ''' Clicks OK in the next message box with the title Caption, once Seen is told of it. The save
+    ''' dialog asks "Save" before it overwrites a file; the program's own messages have no title.
+    ''' </summary>
+    Public Sub AnswerMessageBox(Caption As String, Seen As Action)
+        Dim Ticker As New Timer With {.Interval = 50}
+        AddHandler Ticker.Tick,
+            Sub()
+                Dim Box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.GetType.Name = "MessageBoxForm" AndAlso F.Text = Caption)
+                If Box Is Nothing Then Exit Sub
+                Ticker.Stop()
+                Seen()
+                Box.Controls.OfType(Of Button).First(Function(B) B.Text = "OK").PerformClick()
+            End Sub
+        Ticker.Start()
+    End Sub
+
 End Module
