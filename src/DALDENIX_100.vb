@@ -36,6 +36,9 @@ Public Class DALDENIX_100
     Private FnLog As String 'ファイル名
     Private Logs As System.IO.StreamWriter
 
+    Private FlgCmdStart As Boolean = False
+    Private CmdBuf As String
+
     'Lifetime を 10 秒とする（言い換えると 10 秒分の履歴がグラフに残る）
     Const TimeScaleInit As Double = 10 'Initial value of Time scale
 
@@ -107,11 +110,14 @@ Public Class DALDENIX_100
         Try
             Call Connect()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
-        ' Runs after Connect returns or throws. Clearing the queues and the state makes the next
-        ' session's chart and command list start empty.
+        ' Runs after Connect returns or throws. Clearing the queues, a frame left unfinished and the
+        ' state makes the next session's replies, chart and command list start empty.
+        CmdQueue.Clear()
+        CmdBuf = ""
+        FlgCmdStart = False
         DetectQueue.Clear()
         StatDetect = 0
         CQTime.Clear()
@@ -211,15 +217,20 @@ Public Class DALDENIX_100
 
                     Case Else
                         If Cmd.StartsWith("@SP") Then
-                            ' Assigning a changed text raises txtThreshP_TextChanged, which sends
-                            ' the value back as an @SP set command. A payload that is not an
-                            ' integer makes Parse throw, which leaves Connect and ends the session
-                            ' through the teardown in cmdConnect_Click.
+                            ' The text is assigned with FlgtxtThreshPEnable cleared, so that
+                            ' txtThreshP_TextChanged does not send the value back as an @SP set
+                            ' command. A payload that is not an integer makes Parse throw, which
+                            ' leaves Connect and ends the session through the teardown in
+                            ' cmdConnect_Click.
+                            FlgtxtThreshPEnable = False
                             txtThreshP.Text = Cmd.Substring(3)
+                            FlgtxtThreshPEnable = True
                             ThreshP = Integer.Parse(txtThreshP.Text)
                         End If
                         If Cmd.StartsWith("@SM") Then
+                            FlgtxtThreshMEnable = False
                             txtThreshM.Text = Cmd.Substring(3)
+                            FlgtxtThreshMEnable = True
                             ThreshM = Integer.Parse(txtThreshM.Text)
                         End If
                         If Cmd.StartsWith("@SV") Then
@@ -562,13 +573,11 @@ Public Class DALDENIX_100
     End Sub
 
     ''' <summary>
-    ''' The buffer and the start flag are Static, so a frame split across calls, or left unfinished
-    ''' at disconnect, carries over to the next call. Bytes before an @ are dropped, and the frame
-    ''' is queued without its CRLF.
+    ''' The buffer and the start flag are kept between calls, so a frame split across calls carries
+    ''' over to the next call; cmdConnect_Click clears them when the session ends. Bytes before an
+    ''' @ are dropped, and the frame is queued without its CRLF.
     ''' </summary>
     Private Sub Read1Byte()
-        Static FlgCmdStart As Boolean = False
-        Static CmdBuf As String
         Dim Ch As Integer
 
         Ch = Port.ReadByte()
@@ -648,6 +657,7 @@ Public Class DALDENIX_100
 
     End Sub
     Private Sub txtThreshP_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtThreshP.TextChanged
+        If Not FlgtxtThreshPEnable Then Exit Sub
         If Not IsNumeric(txtThreshP.Text) Then Exit Sub
 
         SendCmd("@SP" + txtThreshP.Text.Trim)
@@ -655,6 +665,7 @@ Public Class DALDENIX_100
     End Sub
 
     Private Sub txtThreshM_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtThreshM.TextChanged
+        If Not FlgtxtThreshMEnable Then Exit Sub
         If Not IsNumeric(txtThreshM.Text) Then Exit Sub
 
         SendCmd("@SM" + txtThreshM.Text.Trim)

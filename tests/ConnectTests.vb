@@ -212,6 +212,8 @@ Public Class ConnectTests
         Dim Line As Integer = Device.OpenLine(Port)
         Try
             Dim Form = Session.Open(Port)
+            ' The error that ends the session is shown, and the user closes it.
+            AnswerMessageBox("", Sub() Return)
             Assert.False(Run(Form,
                 Iterator Function() As IEnumerable(Of Func(Of Boolean))
                     Device.Send(Line, "@SPxyz" + vbCrLf)
