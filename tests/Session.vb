@@ -112,22 +112,32 @@ Public Module Session
     End Sub
 
     ''' <summary>
+    ''' Once a window that Match picks is open, as the next step's dialog is, hands it to Act.
+    ''' </summary>
+    Private Sub Answer(Match As Func(Of Form, Boolean), Act As Action(Of Form))
+        Dim Ticker As New Timer With {.Interval = 50}
+        AddHandler Ticker.Tick,
+            Sub()
+                Dim Window As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Match)
+                If Window Is Nothing Then Exit Sub
+                Ticker.Stop()
+                Act(Window)
+            End Sub
+        Ticker.Start()
+    End Sub
+
+    ''' <summary>
     ''' Answers the save dialog that the next click opens, as a user does: types FileName and clicks
     ''' Save, or clicks Cancel when FileName is Nothing.
     ''' </summary>
     Public Sub AnswerSaveDialog(FileName As String)
-        Dim Ticker As New Timer With {.Interval = 50}
-        AddHandler Ticker.Tick,
-            Sub()
-                Dim Dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.Text = "Save As")
-                If Dialog Is Nothing Then Exit Sub
-                Ticker.Stop()
+        Answer(Function(F) F.Text = "Save As",
+            Sub(Dialog)
                 If FileName IsNot Nothing Then
                     Dialog.Controls.OfType(Of ComboBox).First(Function(Box) Box.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
                 End If
                 Dialog.Controls.OfType(Of Button).First(Function(B) B.Text = If(FileName Is Nothing, "Cancel", "Save")).PerformClick()
-            End Sub
-        Ticker.Start()
+            End Sub)
     End Sub
 
     ''' <summary>
@@ -135,16 +145,11 @@ Public Module Session
     ''' dialog asks "Save" before it overwrites a file; the program's own messages have no title.
     ''' </summary>
     Public Sub AnswerMessageBox(Caption As String, Seen As Action)
-        Dim Ticker As New Timer With {.Interval = 50}
-        AddHandler Ticker.Tick,
-            Sub()
-                Dim Box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.GetType.Name = "MessageBoxForm" AndAlso F.Text = Caption)
-                If Box Is Nothing Then Exit Sub
-                Ticker.Stop()
+        Answer(Function(F) F.GetType.Name = "MessageBoxForm" AndAlso F.Text = Caption,
+            Sub(Box)
                 Seen()
                 Box.Controls.OfType(Of Button).First(Function(B) B.Text = "OK").PerformClick()
-            End Sub
-        Ticker.Start()
+            End Sub)
     End Sub
 
 End Module
