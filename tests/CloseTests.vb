@@ -26,18 +26,34 @@ Public Class CloseTests
     End Function
 
     ''' <summary>
-    ''' Clicks the named control in Window, a window of the program whose client area is Size, where
-    ''' a window of this process laid out at that size has it.
+    ''' Waits up to ten seconds for the file Path to exist.
     ''' </summary>
-    Private Shared Sub ClickIn(Window As String, Size As Size, Name As String, Display As String)
+    Private Shared Sub WaitForFile(Path As String)
+        Dim Deadline As Date = Date.Now.AddSeconds(10)
+        While Not IO.File.Exists(Path) AndAlso Date.Now < Deadline
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
+
+    ''' <summary>
+    ''' A window of this process laid out as a window of the program whose client area is Size, with
+    ''' the session's controls shown, so that it tells where each control of that window lies.
+    ''' </summary>
+    Private Shared Function LaidOut(Size As Size) As DALDENIX_100
         Dim Form As New DALDENIX_100
         Form.Show()
         Form.WindowState = FormWindowState.Normal
         Form.ClientSize = Size
         Find(Form, "tlpGraph").Visible = True
-        Dim Control = Find(Form, Name)
-        Dim Centre = Form.PointToClient(Control.PointToScreen(New Point(Control.Width \ 2, Control.Height \ 2)))
-        Form.Hide()
+        Return Form
+    End Function
+
+    ''' <summary>
+    ''' Clicks the named control in Window where Layout, laid out as Window is, has it.
+    ''' </summary>
+    Private Shared Sub ClickIn(Window As String, Layout As Form, Name As String, Display As String)
+        Dim Control = Find(Layout, Name)
+        Dim Centre = Layout.PointToClient(Control.PointToScreen(New Point(Control.Width \ 2, Control.Height \ 2)))
         Assert.NotNull(XDo("mousemove --window " + Window + " --sync " & Centre.X & " " & Centre.Y & " click 1", Display))
     End Sub
 
@@ -54,10 +70,7 @@ Public Class CloseTests
         IO.File.Delete(Ready)
         Dim Manager = Start("openbox", "--startup ""touch " + Ready + """", Display)
         Try
-            Dim Deadline As Date = Date.Now.AddSeconds(10)
-            While Not IO.File.Exists(Ready) AndAlso Date.Now < Deadline
-                Threading.Thread.Sleep(50)
-            End While
+            WaitForFile(Ready)
             Using New Board("/dev/ttyACM93")
                 Dim App = Start("mono", """" + IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "App.exe") + """", Display)
                 Const Title As String = " --onlyvisible --name ""^DALDENIX Evaluate"""
@@ -72,21 +85,19 @@ Public Class CloseTests
                     If Geometry IsNot Nothing Then Exit For
                 Next
                 Dim Values = Geometry.ToDictionary(Function(L) L.Split("="c)(0), Function(L) CInt(L.Split("="c)(1)))
-                Dim Size As New Size(Values("WIDTH"), Values("HEIGHT"))
-                ClickIn(Window, Size, "cmdConnect", Display)
+                Dim Layout = LaidOut(New Size(Values("WIDTH"), Values("HEIGHT")))
+                ClickIn(Window, Layout, "cmdConnect", Display)
                 ' The save buttons show with the session; a click before they do is lost and is
                 ' made again.
                 For Attempt = 1 To 3
                     Threading.Thread.Sleep(1000)
-                    ClickIn(Window, Size, "cmdSaveDetect", Display)
+                    ClickIn(Window, Layout, "cmdSaveDetect", Display)
                     If XDo("search --sync --onlyvisible --name ""^Save As$""", Display, 3) IsNot Nothing Then Exit For
                 Next
+                Layout.Hide()
                 Assert.NotNull(XDo("type --delay 10 " + FileName, Display))
                 Assert.NotNull(XDo("key Return", Display))
-                Deadline = Date.Now.AddSeconds(10)
-                While Not IO.File.Exists(FileName) AndAlso Date.Now < Deadline
-                    Threading.Thread.Sleep(50)
-                End While
+                WaitForFile(FileName)
                 ' A key press on a new display is now and then lost, so Alt+F4 is pressed again, up
                 ' to three times, while the program still runs.
                 For Press = 1 To 3
