@@ -11,12 +11,12 @@ Public Class StartTests
         Try
             Dim Form As New DALDENIX_100
             Form.Show()
-            Dim Ports As ComboBox = Form.Controls.Find("cmbSerialPort", True)(0)
+            Dim Ports As ComboBox = Find(Form, "cmbSerialPort")
             Dim Names = Ports.Items.Cast(Of String).ToArray
             Assert.Equal({"/dev/ttyACM90", "/dev/ttyACM100"}, Names.Skip(Names.Length - 2))
             Assert.Equal("/dev/ttyACM100", Ports.SelectedItem)
-            Assert.Equal("10", Form.Controls.Find("cmbTimeScale", True)(0).Text)
-            Dim Chart As Chart = Form.Controls.Find("chartDetect", True)(0)
+            Assert.Equal("10", Find(Form, "cmbTimeScale").Text)
+            Dim Chart As Chart = Find(Form, "chartDetect")
             Assert.Equal("Detect", Chart.Series.Single.Name)
             Form.Hide()
         Finally
