@@ -252,7 +252,7 @@ Public Class DALDENIX_100
             DeltaT = (System.DateTime.Now - T0).TotalSeconds
 
             With chartDetect.ChartAreas(0)
-                .AxisX.Minimum = 0 + 0
+                .AxisX.Minimum = 0
                 .AxisX.Maximum = cmbTimeScale.Text
             End With
 
@@ -481,7 +481,7 @@ Public Class DALDENIX_100
         ' This is the number of text lines that fit in the label. With a height of 100 and a font
         ' size of 9, Int(100 / 12) - 1 = 7. Each queue is trimmed so it holds at most this many
         ' entries after the add.
-        MaxLine = CSng(Int(lblcmdTime.Height / (lblcmdTime.Font.Size + 3))) - 1
+        MaxLine = Int(lblcmdTime.Height / (lblcmdTime.Font.Size + 3)) - 1
 
         ' The full log uses time since the log started, while the on-screen list uses time since
         ' connecting.
