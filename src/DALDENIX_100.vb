@@ -638,11 +638,7 @@ Public Class DALDENIX_100
 
     Private Sub TableLayoutPanel_CellPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.TableLayoutCellPaintEventArgs)
 
-        With e.Graphics
-            Dim rect As Rectangle = e.CellBounds
-            ControlPaint.DrawBorder(e.Graphics, rect, Color.Black, ButtonBorderStyle.Solid)
-
-        End With
+        ControlPaint.DrawBorder(e.Graphics, e.CellBounds, Color.Black, ButtonBorderStyle.Solid)
 
     End Sub
     ''' <summary>
@@ -673,7 +669,6 @@ Public Class DALDENIX_100
     End Sub
     Private Function IsInteger(ByVal Str As String) As Boolean
         Dim i As Integer, Ch As Integer
-        Dim Str2 As String = Str.Trim
         For i = 0 To Str.Length - 1
             Ch = Asc(Str.Substring(i, 1))
             If Ch < Asc("0") Or Asc("9") < Ch Then
