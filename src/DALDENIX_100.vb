@@ -43,7 +43,7 @@ Public Class DALDENIX_100
     Const TimeScaleInit As Double = 10 'Initial value of Time scale
 
 
-    Private Sub DALDENIX_001_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub DALDENIX_100_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         InitTimeTable()
         InitGraph()
         SetSerialPortList()
@@ -646,7 +646,7 @@ Public Class DALDENIX_100
     ''' resume after the form is gone. A log being recorded is closed first, so that its buffered
     ''' lines reach the file.
     ''' </summary>
-    Private Sub DALDENIX_001_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub DALDENIX_100_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Call WriteLogEnd()
         End
 
