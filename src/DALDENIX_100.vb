@@ -141,7 +141,7 @@ Public Class DALDENIX_100
         Dim DeltaT As Double
         ' Static, so the pass counter keeps counting across connections.
         Static Count As Integer = 0
-        Dim i, j As Integer, Nsec As Integer
+        Dim i, j As Integer, DetectOldest As Integer
 
         '//　② 接続している mbed が提供しているシリアルポートデバイスを ComboBox に表示し、リスト中より選択できるようにすること。
         '//     最後にリストアップされたポートデバイスを選択すること（図１）。
@@ -263,10 +263,10 @@ Public Class DALDENIX_100
             j = 0
 
             With chartDetect.Series(0)
-                ' The current state anchors X = 0. Nsec ends as the value of the oldest plotted
-                ' point, which is then carried to the right edge of the axis.
+                ' The current state anchors X = 0. DetectOldest ends as the value of the oldest
+                ' plotted point, which is then carried to the right edge of the axis.
                 .Points.AddXY(0, StatDetect)
-                Nsec = StatDetect
+                DetectOldest = StatDetect
             End With
 
             ' Walks from newest to oldest and plots age (now minus event time) on X, so X = 0 is
@@ -276,7 +276,7 @@ Public Class DALDENIX_100
                 If (DeltaT - DetectQueue(i)(0) < cmbTimeScale.Text) Then
                     With chartDetect.Series(0)
                         .Points.AddXY(DeltaT - DetectQueue(i)(0), DetectQueue(i)(1))
-                        Nsec = DetectQueue(i)(1)
+                        DetectOldest = DetectQueue(i)(1)
                     End With
                 Else
                     ' Entries are in time order with the oldest at the front, so the too-old ones
@@ -288,7 +288,7 @@ Public Class DALDENIX_100
 
 
             With chartDetect.Series(0)
-                .Points.AddXY(CDbl(cmbTimeScale.Text), Nsec)
+                .Points.AddXY(CDbl(cmbTimeScale.Text), DetectOldest)
             End With
             'Queueの後ろのほうを古い時刻にすると便利がよい
             'グラフに不要な古いデータを捨てる
