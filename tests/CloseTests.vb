@@ -26,16 +26,6 @@ Public Class CloseTests
     End Function
 
     ''' <summary>
-    ''' Waits up to ten seconds for the file Path to exist.
-    ''' </summary>
-    Private Shared Sub WaitForFile(Path As String)
-        Dim Deadline As Date = Date.Now.AddSeconds(10)
-        While Not IO.File.Exists(Path) AndAlso Date.Now < Deadline
-            Threading.Thread.Sleep(50)
-        End While
-    End Sub
-
-    ''' <summary>
     ''' A window of this process laid out as a window of the program whose client area is Size, with
     ''' the session's controls shown, so that it tells where each control of that window lies.
     ''' </summary>
@@ -70,7 +60,7 @@ Public Class CloseTests
         IO.File.Delete(Ready)
         Dim Manager = Start("openbox", "--startup ""touch " + Ready + """", Display)
         Try
-            WaitForFile(Ready)
+            WaitFor(Function() IO.File.Exists(Ready), 10)
             Using New Board("/dev/ttyACM93")
                 Dim App = Start("mono", """" + IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "App.exe") + """", Display)
                 Const Title As String = " --onlyvisible --name ""^DALDENIX Evaluate"""
@@ -97,7 +87,7 @@ Public Class CloseTests
                 Layout.Hide()
                 Assert.NotNull(XDo("type --delay 10 " + FileName, Display))
                 Assert.NotNull(XDo("key Return", Display))
-                WaitForFile(FileName)
+                WaitFor(Function() IO.File.Exists(FileName), 10)
                 ' A key press on a new display is now and then lost, so Alt+F4 is pressed again, up
                 ' to three times, while the program still runs.
                 For Press = 1 To 3

@@ -152,11 +152,7 @@ Public Class ConnectTests
             Assert.Equal("Connect", Find(Form, "cmdConnect").Text)
             Dim Ports As ComboBox = Find(Form, "cmbSerialPort")
             Using New Board("/dev/ttyACM92")
-                Dim Deadline As Date = Date.Now.AddSeconds(5)
-                While Not Ports.Items.Contains("/dev/ttyACM92") AndAlso Date.Now < Deadline
-                    Application.DoEvents()
-                    Threading.Thread.Sleep(20)
-                End While
+                WaitFor(Function() Ports.Items.Contains("/dev/ttyACM92"), 5)
                 Assert.Equal("/dev/ttyACM92", Ports.SelectedItem)
             End Using
             Ports.SelectedItem = Port
@@ -175,10 +171,7 @@ Public Class ConnectTests
             Assert.True(Form.IsOpen)
             Form.SendCmd("@U")
             Form.SendCmd("@Q2?")
-            Dim Deadline As Date = Date.Now.AddSeconds(5)
-            While Form.Port.BytesToRead < 4 AndAlso Date.Now < Deadline
-                Threading.Thread.Sleep(20)
-            End While
+            WaitFor(Function() Form.Port.BytesToRead >= 4, 5)
             Assert.Equal("@U" + vbCrLf, Form.Port.ReadExisting)
             ' SetPort closes an open port before it changes the settings.
             Form.SetPort(Port, 9600)

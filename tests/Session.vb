@@ -112,6 +112,17 @@ Public Module Session
     End Sub
 
     ''' <summary>
+    ''' Waits up to Seconds for Condition to hold, while the windows' events run.
+    ''' </summary>
+    Public Sub WaitFor(Condition As Func(Of Boolean), Seconds As Integer)
+        Dim Deadline As Date = Date.Now.AddSeconds(Seconds)
+        While Not Condition() AndAlso Date.Now < Deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    ''' <summary>
     ''' Once a window that Match picks is open, as the next step's dialog is, hands it to Act.
     ''' </summary>
     Private Sub Answer(Match As Func(Of Form, Boolean), Act As Action(Of Form))
